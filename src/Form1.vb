@@ -20,7 +20,7 @@ Namespace SettingWallpaper
             Dim key = "HKEY_CURRENT_USER\Control Panel\Desktop"
             Dim i = StyleBox.SelectedIndex
             My.Computer.Registry.SetValue(key, "WallpaperStyle", {"10", "6", "2", "0", "0"}(i))
-            My.Computer.Registry.SetValue(key, "TileWallpaper", If(i = 3, "1", "0"))
+            My.Computer.Registry.SetValue(key, "TileWallpaper", If(i = NativeMethods.Style.Tile, "1", "0"))
             Text = If(NativeMethods.SystemParametersInfo(20, 0, PathBox.Text, 3) <> 0, "Done", "Failed")
         End Sub
     End Class
